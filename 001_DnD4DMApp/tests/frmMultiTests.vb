@@ -1,0 +1,42 @@
+<TestFixture, Apartment(Threading.ApartmentState.STA)>
+Public Class frmMultiTests
+
+    ''' <summary>
+    ''' Types a value into a cell and ends the edit, as a user does by leaving the cell.
+    ''' </summary>
+    Private Sub EditCell(ByVal grid As DataGridView, ByVal col As Integer, ByVal row As Integer, ByVal text As String)
+        grid.CurrentCell = grid(col, row)
+        grid.BeginEdit(True)
+        grid.EditingControl.Text = text
+        grid.NotifyCurrentCellDirty(True)
+        grid.EndEdit()
+    End Sub
+
+    <Test>
+    Public Sub TotalFillsCurrentAndDamageSetsStatus()
+        Dim frm As DnD4_DM_App.frmMulti = Global.DnD4_DM_App.My.Forms.frmMulti
+        frm.Show()
+        Dim grid As DataGridView = frm.tblContent
+        EditCell(grid, 0, 0, "Goblin")
+        EditCell(grid, 0, 1, "Ogre")
+        EditCell(grid, 3, 0, "15")
+        EditCell(grid, 3, 1, "40")
+        Assert.AreEqual("15", grid(2, 0).Value)
+        Assert.AreEqual("40", grid(2, 1).Value)
+
+        ' 15 total: 8 left is above 7 (half rounded down), 7 is bloodied, 0 is dead.
+        EditCell(grid, 4, 0, "7")
+        Assert.AreEqual("8", grid(2, 0).Value)
+        Assert.IsNull(grid(5, 0).Value)
+        EditCell(grid, 4, 0, "1")
+        Assert.AreEqual("Bloodied!", grid(5, 0).Value)
+        EditCell(grid, 4, 1, "45")
+        Assert.AreEqual("-5", grid(2, 1).Value)
+        Assert.AreEqual("Dead!", grid(5, 1).Value)
+        EditCell(grid, 4, 0, "7")
+        Assert.AreEqual("0", grid(2, 0).Value)
+        Assert.AreEqual("Dead!", grid(5, 0).Value)
+        frm.Close()
+    End Sub
+
+End Class

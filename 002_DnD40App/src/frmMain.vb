@@ -240,7 +240,7 @@ Public Class frmMain
 
 
     Private Sub HPTotalSet(ByVal value As Decimal, ByVal undo As Boolean, ByVal import As Boolean)
-        ' The undo path records nothing and also resets current HP to the restored total.
+        ' The undo path records nothing. Both paths reset current HP to the total.
         If undo Then
             dTotalHP = value
             tbxHPTotal.Text = value.ToString
@@ -258,6 +258,7 @@ Public Class frmMain
         HPBloodiedSet(Math.Floor(value / 2), False, import)
         dPrevHP = Nothing
         SurgeValueSet(Math.Floor(dBloodiedHP / 2), False, import)
+        HPCurrSet(dTotalHP, False, import)
         If Not import Then
             HistoryAdd("Total HP set to " & dTotalHP.ToString & ".", False, import)
         End If

@@ -335,6 +335,16 @@ Public Class frmMain
         End Select
     End Sub
 
+    Private Sub Redo()
+        Dim sVar As String = coRedoVarStack.Pop
+        Dim oVal As Object = coRedoValStack.Pop
+        Select Case sVar
+            Case "dTotalHP"
+                ' Set again the normal way, which pushes the value back on the undo stack.
+                HPTotalSet(oVal, False, False)
+        End Select
+    End Sub
+
     Private Sub RedoPush(ByVal sVar As String, ByVal oVal As Object)
         coRedoVarStack.Push(sVar)
         coRedoValStack.Push(oVal)
@@ -455,11 +465,15 @@ Public Class frmMain
     End Sub
 
     Private Sub UndoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UndoToolStripMenuItem.Click
-
+        If coUndoVarStack.Count > 0 Then
+            Undo()
+        End If
     End Sub
 
     Private Sub RedoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RedoToolStripMenuItem.Click
-
+        If coRedoVarStack.Count > 0 Then
+            Redo()
+        End If
     End Sub
 #End Region
 End Class

@@ -80,7 +80,7 @@ Public Class SingleXML
                         ' Values are taken in the order Export writes them: Name, HP Total,
                         ' Current, Temp, surge Total, HealVal, Remaining, History.
                         Case Is = "Character"
-                            listArray(idxChar) = New ArrayList
+                            listArray.Add(New ArrayList(New Object(7) {}))
                             listArray(idxChar)(idxList) = XMLReader.GetAttribute("Name")
                             idxList += 1
 
@@ -101,17 +101,19 @@ Public Class SingleXML
                             idxList += 1
 
                         Case Is = "History"
-                            listArray(idxChar)(idxList) = XMLReader.Value
-                            idxList += 1
+                            listArray(idxChar)(idxList) = XMLReader.ReadString
+                            ' History ends a Character; the next one starts a new list.
+                            idxChar += 1
+                            idxList = 0
 
                     End Select
 
                 End If
 
-                idxChar += 1
-                idxList = 0
-
             End While
+
+            ' The form shows the first Character read.
+            frmMain.CharacterSet(listArray(0))
 
         Catch ex As Exception
 

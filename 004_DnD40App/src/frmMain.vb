@@ -216,6 +216,28 @@ Public Class frmMain
         End If
     End Sub
 
+    'Set Imported Character
+    '-------------------------------------------------------------------------
+    Friend Sub CharacterSet(ByVal alChar As ArrayList)
+        ' Values come in the order Export writes them: Name, HP Total, Current, Temp, surge Total,
+        ' HealVal, Remaining, History.
+        tbxName.Text = alChar(0)
+        tbxHPTotal.Text = alChar(1)
+        tbxHPCurr.Text = alChar(2)
+        tbxHPTemp.Text = alChar(3)
+        tbxSurgesTotal.Text = alChar(4)
+        tbxHPSurgesVal.Text = alChar(5)
+        tbxSurgesLeft.Text = alChar(6)
+        tbxHPHistory.Text = alChar(7)
+        dTotalHP = tbxHPTotal.Text
+        dBloodiedHP = Math.Floor(dTotalHP / 2)          ' bloodied is derived as Set does
+        dCurrHP = tbxHPCurr.Text
+        dTempHP = tbxHPTemp.Text
+        dSurgeTotal = tbxSurgesTotal.Text
+        dSurgeVal = tbxHPSurgesVal.Text
+        dSurgeLeft = tbxSurgesLeft.Text
+    End Sub
+
     'Menu Click End Enc
     '-------------------------------------------------------------------------
     Private Sub btnEncEnd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEncEnd.Click

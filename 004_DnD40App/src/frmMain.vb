@@ -201,6 +201,7 @@ Public Class frmMain
         dCurrHP = dTotalHP
         tbxHPCurr.Text = dCurrHP.ToString
         dSurgeLeft = dSurgeTotal
+        tbxSurgesLeft.Text = dSurgeLeft.ToString
         tbxHPHistory.Text = "Resurrected" + vbNewLine + tbxHPHistory.Text
         lblDead.Visible = False
         btnRez.Visible = False

@@ -33,6 +33,7 @@ Public Class frmMain
                     tbxHPHistory.Text = "D: Lost " + _
                         iDamage.ToString + " Temp HP" + vbNewLine + tbxHPHistory.Text
                     tbxHPTemp.Text = dTempHP.ToString
+                    iDamage = 0                             ' temp HP took it all
                 Else                                        ' If damage is more than temp hp
                     ' Example: 5 temp HP and 8 damage leaves 3 to come off current HP, and temp
                     ' drops to 0. Damage equal to the temp HP also lands here and leaves no damage

@@ -1,17 +1,6 @@
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class frmMultiTests
 
-    ''' <summary>
-    ''' Types a value into a cell and ends the edit, as a user does by leaving the cell.
-    ''' </summary>
-    Private Sub EditCell(ByVal grid As DataGridView, ByVal col As Integer, ByVal row As Integer, ByVal text As String)
-        grid.CurrentCell = grid(col, row)
-        grid.BeginEdit(True)
-        grid.EditingControl.Text = text
-        grid.NotifyCurrentCellDirty(True)
-        grid.EndEdit()
-    End Sub
-
     <Test>
     Public Sub TotalFillsCurrentAndDamageSetsStatus()
         Dim frm As DnD4_DM_App.frmMulti = Global.DnD4_DM_App.My.Forms.frmMulti

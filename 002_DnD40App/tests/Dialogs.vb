@@ -1,6 +1,6 @@
 ''' <summary>
-''' Test helpers that act as the user on windows the code under test opens: a modal window blocks
-''' the calling thread, so it is answered from a timer started before the call.
+''' Test helpers that act as the user on the programs' forms, shared by the test projects. A modal
+''' window blocks the calling thread, so it is answered from a timer started before the call.
 ''' </summary>
 Friend Module Dialogs
 
@@ -35,6 +35,25 @@ Friend Module Dialogs
                    dlg.AcceptButton.PerformClick()
                End Sub
     End Function
+
+    ''' <summary>
+    ''' Types a value into a box and clicks the button beside it.
+    ''' </summary>
+    Friend Sub Enter(ByVal box As TextBox, ByVal text As String, ByVal button As Button)
+        box.Text = text
+        button.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Types a value into a grid cell and ends the edit, as a user does by leaving the cell.
+    ''' </summary>
+    Friend Sub EditCell(ByVal grid As DataGridView, ByVal col As Integer, ByVal row As Integer, ByVal text As String)
+        grid.CurrentCell = grid(col, row)
+        grid.BeginEdit(True)
+        grid.EditingControl.Text = text
+        grid.NotifyCurrentCellDirty(True)
+        grid.EndEdit()
+    End Sub
 
     ''' <summary>
     ''' Presses Enter in a control, as a user does with the keyboard.

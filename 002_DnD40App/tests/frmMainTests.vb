@@ -16,11 +16,6 @@ Public Class frmMainTests
         Global.DnD_4._0_App.My.Forms.frmMain = Nothing
     End Sub
 
-    Private Sub Enter(ByVal box As TextBox, ByVal text As String, ByVal button As Button)
-        box.Text = text
-        button.PerformClick()
-    End Sub
-
     Private Function LastEntry() As String
         Return frm.tbxHPHistory.Lines(0)
     End Function

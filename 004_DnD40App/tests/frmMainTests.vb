@@ -15,11 +15,6 @@ Public Class frmMainTests
         Global.DnD_4._0_App.My.Forms.frmMulti = Nothing
     End Sub
 
-    Private Sub Enter(ByVal box As TextBox, ByVal text As String, ByVal button As Button)
-        box.Text = text
-        button.PerformClick()
-    End Sub
-
     Private Function LastEntry() As String
         Return frm.tbxHPHistory.Lines(0)
     End Function
@@ -184,13 +179,9 @@ Public Class frmMainTests
         Dim multi As DnD_4._0_App.frmMulti = Global.DnD_4._0_App.My.Forms.frmMulti
         Assert.IsTrue(multi.Visible)
         Dim grid As DataGridView = multi.tblContent
-        For Each edit As String() In New String()() {New String() {"0", "Goblin"}, New String() {"3", "20"}, New String() {"4", "10"}}
-            grid.CurrentCell = grid(CInt(edit(0)), 0)
-            grid.BeginEdit(True)
-            grid.EditingControl.Text = edit(1)
-            grid.NotifyCurrentCellDirty(True)
-            grid.EndEdit()
-        Next
+        EditCell(grid, 0, 0, "Goblin")
+        EditCell(grid, 3, 0, "20")
+        EditCell(grid, 4, 0, "10")
         Assert.AreEqual("10", grid(2, 0).Value)
         Assert.AreEqual("Bloodied!", grid(5, 0).Value)
     End Sub

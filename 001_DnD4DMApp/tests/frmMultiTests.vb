@@ -25,6 +25,28 @@ Public Class frmMultiTests
         EditCell(grid, 4, 0, "7")
         Assert.AreEqual("0", grid(2, 0).Value)
         Assert.AreEqual("Dead!", grid(5, 0).Value)
+        ' A negative change heals: 8 is above 7, so the status clears.
+        EditCell(grid, 4, 0, "-8")
+        Assert.AreEqual("8", grid(2, 0).Value)
+        Assert.IsNull(grid(5, 0).Value)
+        frm.Close()
+    End Sub
+
+    <Test>
+    Public Sub EmptyOrTextCellsChangeNothing()
+        Dim frm As DnD4_DM_App.frmMulti = Global.DnD4_DM_App.My.Forms.frmMulti
+        frm.Show()
+        Dim grid As DataGridView = frm.tblContent
+        ' Leaving the total HP cell as it was, empty.
+        grid.CurrentCell = grid(3, 0)
+        grid.BeginEdit(True)
+        grid.EndEdit()
+        EditCell(grid, 4, 0, "5")
+        Assert.IsNull(grid(5, 0).Value)
+        EditCell(grid, 3, 0, "20")
+        EditCell(grid, 4, 0, "lots")
+        EditCell(grid, 4, 0, "")
+        Assert.AreEqual("20", grid(2, 0).Value)
         frm.Close()
     End Sub
 

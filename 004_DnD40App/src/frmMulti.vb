@@ -14,8 +14,10 @@ Public Class frmMulti
             ElseIf intCol = 2 Then 'CurrHP
             ElseIf intCol = 3 Then 'TotHP
                 ' Editing total HP resets current HP to the new total.
-                .Item(2, intRow).Value = .Item(intCol, intRow).Value.ToString
+                .Item(2, intRow).Value = .Item(intCol, intRow).Value
             ElseIf intCol = 4 Then 'HPChange
+                ' A change that is not a number, or a row with no total HP, changes nothing.
+                If Not IsNumeric(.Item(intCol, intRow).Value) Or Not IsNumeric(.Item(3, intRow).Value) Then Exit Sub
                 Dim decHPTot, decBlood As Decimal, intHPChange, intCHP As Integer
                 decHPTot = CDec(.Item(3, intRow).Value.ToString)
                 ' Bloodied at half the total rounded down, e.g. a total of 25 gives 12.
@@ -26,6 +28,8 @@ Public Class frmMulti
                 intCHP = intCHP - intHPChange
                 If intCHP <= Convert.ToInt32(decBlood) Then
                     .Item(5, intRow).Value = "Bloodied!"
+                Else
+                    .Item(5, intRow).Value = Nothing
                 End If
                 ' Checked after bloodied so that Dead! replaces Bloodied!.
                 If intCHP <= 0 Then

@@ -179,11 +179,20 @@ Public Class frmMainTests
         Dim multi As DnD_4._0_App.frmMulti = Global.DnD_4._0_App.My.Forms.frmMulti
         Assert.IsTrue(multi.Visible)
         Dim grid As DataGridView = multi.tblContent
+        ' Leaving the total HP cell as it was, empty; a change then has no total to work from.
+        grid.CurrentCell = grid(3, 0)
+        grid.BeginEdit(True)
+        grid.EndEdit()
+        EditCell(grid, 4, 0, "5")
         EditCell(grid, 0, 0, "Goblin")
         EditCell(grid, 3, 0, "20")
+        EditCell(grid, 4, 0, "lots")
         EditCell(grid, 4, 0, "10")
         Assert.AreEqual("10", grid(2, 0).Value)
         Assert.AreEqual("Bloodied!", grid(5, 0).Value)
+        EditCell(grid, 4, 0, "-5")
+        Assert.AreEqual("15", grid(2, 0).Value)
+        Assert.IsNull(grid(5, 0).Value)
     End Sub
 
     <Test>

@@ -48,8 +48,8 @@ Public Class SingleXML
         'i = row
         'j = col
         Try
-            ' The shared array is never cleared, so rows this file does not reach keep values from
-            ' an earlier import.
+            ' Cleared first, so no rows are left over from an earlier import.
+            ReDim CharacterDetails(20, 7)
             While reader.Read
                 Select Case reader.NodeType
                     Case XmlNodeType.Element

@@ -30,8 +30,8 @@ Public Class frmMain
             Exit Sub
         End If
 
-        If tbxHPDmg.Text <> "" Then
-            ' CDec throws on text that is not a number. Only an empty box is screened out.
+        If IsNumeric(tbxHPDmg.Text) Then
+            ' An empty box, or text that is not a number, does nothing.
             dTakenDmg = CDec(tbxHPDmg.Text)
             ' Temp HP absorbs damage first. For example, 5 temp and 8 damage leaves 0 temp and 3
             ' off current HP. With 10 temp and 4 damage, 6 temp is left and 0 damage is logged.
@@ -52,8 +52,9 @@ Public Class frmMain
             tbxHPCurr.Text = dCurrHP.ToString
             HistoryAdd("You took " & dTakenDmg.ToString & " damage", False, False)
 
-            ' The Visible check makes "Bloodied" log only once, on crossing the threshold.
-            If dCurrHP <= dBloodiedHP And lblBloodied.Visible = False Then
+            ' The Visible checks make "Bloodied" log only once, on crossing the threshold, and not
+            ' again once dead.
+            If dCurrHP <= dBloodiedHP And lblBloodied.Visible = False And lblDead.Visible = False Then
                 lblBloodied.Visible = True
                 HistoryAdd("You are Bloodied!", False, False)
             End If
@@ -74,11 +75,11 @@ Public Class frmMain
     End Sub
 
     Private Sub btnHeal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHeal.Click
-        If tbxHPTotal.Text = "" Then
+        If tbxHPTotal.Text = "" Or Not IsNumeric(tbxHPHeal.Text) Then
             Exit Sub
         End If
 
-        ' The surge is counted before the amount box is checked. A heal still applies when no
+        ' Only a heal with a number in the amount box counts a surge. A heal still applies when no
         ' surges are left. Freebie covers one heal only and then clears.
         If Not cbxHPFree.Checked Then
             If dSurgeLeft > 0 Then
@@ -149,7 +150,7 @@ Public Class frmMain
     End Sub
 
     Private Sub btnSurgeSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSurgeSet.Click
-        If tbxSurgesTotal.Text <> "" Then
+        If IsNumeric(tbxSurgesTotal.Text) Then
             ' Setting the total refills the surges left to match it.
             SurgeTotalSet(CDec(tbxSurgesTotal.Text), False, False)
             SurgeLeftSet(dSurgeTotal, False, False)
@@ -157,15 +158,15 @@ Public Class frmMain
     End Sub
 
     Private Sub btnHPTotSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHPTotSet.Click
-        If tbxHPTotal.Text = "" Then
+        If Not IsNumeric(tbxHPTotal.Text) Then
             Exit Sub
         End If
         HPTotalSet(CDec(tbxHPTotal.Text), False, False)
     End Sub
 
     ''' <summary>
-    ''' Full rest: HP and surges return to their maximums. Temp HP is zeroed directly, so no temp HP
-    ''' line is logged.
+    ''' Full rest: HP and surges return to their maximums and the Bloodied and Dead labels clear.
+    ''' Temp HP is zeroed directly, so no temp HP line is logged.
     ''' </summary>
     Private Sub btnRest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRest.Click
         dPrevHP = dCurrHP
@@ -176,10 +177,12 @@ Public Class frmMain
         HistoryAdd("Rested", False, False)
         dTempHP = 0
         tbxHPTemp.Text = "0"
+        lblBloodied.Visible = False
+        lblDead.Visible = False
     End Sub
 
     Private Sub btnHPTempSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHPTempSet.Click
-        If tbxHPTemp.Text <> "" Then
+        If IsNumeric(tbxHPTemp.Text) Then
             HPTempSet(CDec(tbxHPTemp.Text), False, False)
             Exit Sub
         End If
@@ -203,11 +206,11 @@ Public Class frmMain
             MsgBox("Failed to import any data", MsgBoxStyle.Critical, "Error")
         Else
             frmCharSelect.cmbCharSelect.DataSource = coCharList
-            frmCharSelect.ShowDialog()
-
             ' SelectedIndex counts only the non-empty rows. It matches the array row only when the
-            ' filled rows start at 0 with no gaps.
-            GetAndSetCharData(frmCharSelect.cmbCharSelect.SelectedIndex)
+            ' filled rows start at 0 with no gaps. Cancel loads nothing.
+            If frmCharSelect.ShowDialog() = DialogResult.OK Then
+                GetAndSetCharData(frmCharSelect.cmbCharSelect.SelectedIndex)
+            End If
         End If
     End Sub
 
@@ -220,12 +223,12 @@ Public Class frmMain
         HistoryAdd(aCharDetails(iID, 7), False, True)
         HistoryAdd("---OLD HISTORY---", False, True)
         CharNameSet(aCharDetails(iID, 0), False, True)
-        HPTotalSet(CDec(aCharDetails(iID, 1)), False, True)
-        HPCurrSet(CDec(aCharDetails(iID, 2)), False, True)
-        HPTempSet(CDec(aCharDetails(iID, 3)), False, True)
-        SurgeTotalSet(CDec(aCharDetails(iID, 4)), False, True)
-        SurgeValueSet(CDec(aCharDetails(iID, 5)), False, True)
-        SurgeLeftSet(CDec(aCharDetails(iID, 6)), False, True)
+        HPTotalSet(Val(aCharDetails(iID, 1)), False, True)
+        HPCurrSet(Val(aCharDetails(iID, 2)), False, True)
+        HPTempSet(Val(aCharDetails(iID, 3)), False, True)
+        SurgeTotalSet(Val(aCharDetails(iID, 4)), False, True)
+        SurgeValueSet(Val(aCharDetails(iID, 5)), False, True)
+        SurgeLeftSet(Val(aCharDetails(iID, 6)), False, True)
     End Sub
 #End Region
 
@@ -447,6 +450,8 @@ Public Class frmMain
         HistoryAdd("Rested", False, False)
         dTempHP = 0
         tbxHPTemp.Text = "0"
+        lblBloodied.Visible = False
+        lblDead.Visible = False
     End Sub
 
     ''' <summary>

@@ -133,12 +133,17 @@ Public Class frmMainTests
         For Each rest As Action In New Action() {AddressOf frm.btnRest.PerformClick, AddressOf frm.RestToolStripMenuItem.PerformClick}
             Enter(frm.tbxHPDmg, "10", frm.btnDamage)
             frm.btnSurge.PerformClick()
+            Enter(frm.tbxHPDmg, "15", frm.btnDamage)
             Enter(frm.tbxHPTemp, "5", frm.btnHPTempSet)
             rest()
             Assert.AreEqual("30", frm.tbxHPCurr.Text)
             Assert.AreEqual("4", frm.tbxSurgesLeft.Text)
             Assert.AreEqual("0", frm.tbxHPTemp.Text)
             Assert.AreEqual("Rested", LastEntry())
+            Assert.IsFalse(frm.lblBloodied.Visible)
+            Enter(frm.tbxHPDmg, "45", frm.btnDamage)
+            rest()
+            Assert.IsFalse(frm.lblDead.Visible)
         Next
         For Each endEnc As Action In New Action() {AddressOf frm.btnEncEnd.PerformClick, AddressOf frm.EncEndToolStripMenuItem.PerformClick}
             Enter(frm.tbxHPTemp, "5", frm.btnHPTempSet)
@@ -148,6 +153,23 @@ Public Class frmMainTests
             Assert.AreEqual("29", frm.tbxHPCurr.Text)
             frm.btnRest.PerformClick()
         Next
+    End Sub
+
+    <Test>
+    Public Sub TextThatIsNotANumberOrAnEmptyHealChangesNothing()
+        Enter(frm.tbxHPTotal, "30", frm.btnHPTotSet)
+        Enter(frm.tbxSurgesTotal, "2", frm.btnSurgeSet)
+        Enter(frm.tbxHPDmg, "x", frm.btnDamage)
+        Enter(frm.tbxHPHeal, "x", frm.btnHeal)
+        Enter(frm.tbxHPHeal, "", frm.btnHeal)
+        frm.cbxHPFree.Checked = True
+        Enter(frm.tbxHPHeal, "", frm.btnHeal)
+        Assert.IsTrue(frm.cbxHPFree.Checked)
+        Enter(frm.tbxHPTemp, "x", frm.btnHPTempSet)
+        Enter(frm.tbxSurgesTotal, "x", frm.btnSurgeSet)
+        Enter(frm.tbxHPTotal, "x", frm.btnHPTotSet)
+        Assert.AreEqual("30", frm.tbxHPCurr.Text)
+        Assert.AreEqual("2", frm.tbxSurgesLeft.Text)
     End Sub
 
     <Test>
@@ -202,6 +224,22 @@ Public Class frmMainTests
     End Sub
 
     <Test>
+    Public Sub ExportBeforeTempHPAndSurgesAreSetImportsThemAsZero()
+        Dim sFile As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString & ".xml")
+        frm.tbxName.Text = "Aria"
+        Enter(frm.tbxHPTotal, "30", frm.btnHPTotSet)
+        AnswerDialogs(ChooseFile(sFile))
+        frm.ExportToolStripMenuItem.PerformClick()
+
+        DropMainForm()
+        ShowMainForm()
+        AnswerDialogs(ChooseFile(sFile), Sub(dlg) CType(dlg, DnD_4._0_App.frmCharSelect).OK_Button.PerformClick())
+        frm.ImportToolStripMenuItem.PerformClick()
+        IO.File.Delete(sFile)
+        Assert.AreEqual(New String() {"30", "0", "0"}, New String() {frm.tbxHPCurr.Text, frm.tbxSurgesTotal.Text, frm.tbxSurgesLeft.Text})
+    End Sub
+
+    <Test>
     Public Sub ImportLoadsTheChosenOfSeveralCharacters()
         Dim sFile As String = IO.Path.GetTempFileName()
         IO.File.WriteAllText(sFile, "<Characters>" & _
@@ -218,11 +256,26 @@ Public Class frmMainTests
                                              sel.OK_Button.PerformClick()
                                          End Sub)
         frm.ImportToolStripMenuItem.PerformClick()
-        IO.File.Delete(sFile)
         Assert.AreEqual(New String() {"Aria", "Bren"}, names.ToArray)
         Assert.AreEqual(New String() {"Bren", "40", "33", "3", "9", "10", "8"}, New String() {frm.tbxName.Text, frm.tbxHPTotal.Text, _
             frm.tbxHPCurr.Text, frm.tbxHPTemp.Text, frm.tbxSurgesTotal.Text, frm.tbxHPSurgesVal.Text, frm.tbxSurgesLeft.Text})
         Assert.AreEqual(New String() {"---OLD HISTORY---", "b"}, frm.tbxHPHistory.Lines.Take(2).ToArray)
+
+        ' A file of one character after a file of two lists only its own; Cancel loads nothing.
+        IO.File.WriteAllText(sFile, "<Characters><Character Name=""Cara""><HP Total=""9"" Current=""9"" Temp=""0"" />" & _
+            "<HealingSurges Total=""1"" HealVal=""2"" Remaining=""1"" /><History>c</History></Character></Characters>")
+        names.Clear()
+        AnswerDialogs(ChooseFile(sFile), Sub(dlg)
+                                             Dim sel As DnD_4._0_App.frmCharSelect = CType(dlg, DnD_4._0_App.frmCharSelect)
+                                             For Each item As Object In sel.cmbCharSelect.Items
+                                                 names.Add(item.ToString)
+                                             Next
+                                             sel.Cancel_Button.PerformClick()
+                                         End Sub)
+        frm.ImportToolStripMenuItem.PerformClick()
+        IO.File.Delete(sFile)
+        Assert.AreEqual(New String() {"Cara"}, names.ToArray)
+        Assert.AreEqual("Bren", frm.tbxName.Text)
     End Sub
 
     <TestCase("<Characters />", New String() {"Error"})>

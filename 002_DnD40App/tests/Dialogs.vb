@@ -6,8 +6,9 @@ Friend Module Dialogs
 
     ''' <summary>
     ''' Hands each modal window, in the order they open, to the next answer, which must close it.
+    ''' Returns the timer, so a test can stop answering windows that should not have opened.
     ''' </summary>
-    Friend Sub AnswerDialogs(ByVal ParamArray answers As Action(Of Form)())
+    Friend Function AnswerDialogs(ByVal ParamArray answers As Action(Of Form)()) As Timer
         Dim queue As New Queue(Of Action(Of Form))(answers)
         Dim answered As New List(Of Form)
         Dim tmr As New Timer With {.Interval = 50}
@@ -22,7 +23,8 @@ Friend Module Dialogs
                                  Next
                              End Sub
         tmr.Start()
-    End Sub
+        Return tmr
+    End Function
 
     ''' <summary>
     ''' Answers an open or save file dialog: types the path as the file name and accepts.

@@ -22,7 +22,7 @@ Public Class frmMain
         If tbxHPTotal.Text = "" Then                        ' If hp total textbox is nothing
             ' Do nothing
 
-        ElseIf tbxHPDmg.Text <> "" Then                     ' If damage textbox has a value in it
+        ElseIf IsNumeric(tbxHPDmg.Text) Then                ' If damage textbox holds a number
 
             ' The damage text is converted to Decimal implicitly, so it has to hold a number.
             iDamage = tbxHPDmg.Text                         ' Move damage text to temp var
@@ -51,9 +51,9 @@ Public Class frmMain
             dCurrHP = dCurrHP - iDamage                     ' Take damage from current hp
             tbxHPCurr.Text = dCurrHP.ToString               ' Update current hp textbox
             tbxHPHistory.Text = "D: " + dCurrHP.ToString + vbNewLine + tbxHPHistory.Text
-            ' The label check means "Bloodied!" is logged only once per crossing, not on every
-            ' later hit while still bloodied.
-            If dCurrHP <= dBloodiedHP And Not lblBloodied.Visible Then ' if currhp <= bloodied
+            ' The label checks mean "Bloodied!" is logged only once per crossing, not on every
+            ' later hit while still bloodied or dead.
+            If dCurrHP <= dBloodiedHP And Not lblBloodied.Visible And Not lblDead.Visible Then ' if currhp <= bloodied
                 lblBloodied.Visible = True              ' Set bloodied label to visible
                 tbxHPHistory.Text = "Bloodied!" + vbNewLine + tbxHPHistory.Text
             End If
@@ -79,7 +79,7 @@ Public Class frmMain
     '----------------------------------------------------------------------------------------------
     Private Sub btnHeal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHeal.Click
 
-        If tbxHPTotal.Text = "" Then                            ' If hp total textbox is nothing
+        If tbxHPTotal.Text = "" Or Not IsNumeric(tbxHPHeal.Text) Then ' If hp total textbox is nothing or no heal amount
             ' Do nothing
         Else
             If Not cbxHPFree.Checked Then                       ' If the heal option is not the freebie check box
@@ -151,7 +151,7 @@ Public Class frmMain
     'Set Surges
     '---------------------------------------------------------------------------------------------
     Private Sub btnSurgeSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSurgeSet.Click
-        If tbxSurgesTotal.Text = "" Then                        ' If surge total is nothing
+        If Not IsNumeric(tbxSurgesTotal.Text) Then              ' If surge total is not a number
             ' do nothing
         Else
             dSurgeTotal = tbxSurgesTotal.Text                   ' Move surge total to var
@@ -164,7 +164,7 @@ Public Class frmMain
     'Set Total HP
     '---------------------------------------------------------------------------------------------
     Private Sub btnHPTotSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHPTotSet.Click
-        If tbxHPTotal.Text = "" Then                        ' If HP Total is nothing, do nothing 
+        If Not IsNumeric(tbxHPTotal.Text) Then              ' If HP Total is not a number, do nothing
             ' do nothing
         Else
             dTotalHP = tbxHPTotal.Text                      ' move total hp text into total hp variable
@@ -176,6 +176,7 @@ Public Class frmMain
             dBloodiedHP = Math.Floor(dTotalHP / 2)          ' set bloodied to half the total
             dSurgeVal = Math.Floor(dBloodiedHP / 2)         ' set surgeval to bloodied / 2
             tbxHPCurr.Text = CStr(dCurrHP)                  ' Update textbox
+            dTempHP = 0                                     ' Clear temp hp
             tbxHPTemp.Text = "0"                            ' Set temp textbox back to 0
             tbxHPSurgesVal.Text = dSurgeVal.ToString        ' Update surgeval textbox
             tbxHPHistory.Text = "I: " + dTotalHP.ToString + vbNewLine + tbxHPHistory.Text
@@ -186,7 +187,7 @@ Public Class frmMain
     '-------------------------------------
     Private Sub btnRest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRest.Click
         dPrevHP = dCurrHP
-        ' A rest restores full HP, refills surges and clears temp HP.
+        ' A rest restores full HP, refills surges and clears temp HP and the Bloodied and Dead labels.
         dCurrHP = dTotalHP
         tbxHPCurr.Text = dCurrHP.ToString
         dSurgeLeft = dSurgeTotal
@@ -194,6 +195,8 @@ Public Class frmMain
         tbxHPHistory.Text = "Rested" + vbNewLine + tbxHPHistory.Text
         dTempHP = 0
         tbxHPTemp.Text = "0"
+        lblBloodied.Visible = False
+        lblDead.Visible = False
     End Sub
 
     Private Sub btnRez_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRez.Click
@@ -209,7 +212,7 @@ Public Class frmMain
     End Sub
 
     Private Sub btnHPTempSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHPTempSet.Click
-        If tbxHPTemp.Text <> "" Then
+        If IsNumeric(tbxHPTemp.Text) Then
             ' The entered value replaces any remaining temp HP rather than adding to it.
             dTempHP = tbxHPTemp.Text
             tbxHPHistory.Text = "T: +" + dTempHP.ToString + " Temp HP" + vbNewLine + tbxHPHistory.Text
@@ -231,13 +234,14 @@ Public Class frmMain
         tbxHPSurgesVal.Text = alChar(5)
         tbxSurgesLeft.Text = alChar(6)
         tbxHPHistory.Text = alChar(7)
-        dTotalHP = tbxHPTotal.Text
+        ' Val reads an empty value, as Export writes for a box never set, as 0.
+        dTotalHP = Val(tbxHPTotal.Text)
         dBloodiedHP = Math.Floor(dTotalHP / 2)          ' bloodied is derived as Set does
-        dCurrHP = tbxHPCurr.Text
-        dTempHP = tbxHPTemp.Text
-        dSurgeTotal = tbxSurgesTotal.Text
-        dSurgeVal = tbxHPSurgesVal.Text
-        dSurgeLeft = tbxSurgesLeft.Text
+        dCurrHP = Val(tbxHPCurr.Text)
+        dTempHP = Val(tbxHPTemp.Text)
+        dSurgeTotal = Val(tbxSurgesTotal.Text)
+        dSurgeVal = Val(tbxHPSurgesVal.Text)
+        dSurgeLeft = Val(tbxSurgesLeft.Text)
     End Sub
 
     'Menu Click End Enc

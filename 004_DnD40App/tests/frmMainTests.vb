@@ -30,6 +30,12 @@ Public Class frmMainTests
         Assert.AreEqual("11", frm.tbxHPSurgesVal.Text)
         Assert.AreEqual("0", frm.tbxHPTemp.Text)
         Assert.AreEqual("I: 45", LastEntry())
+
+        ' A new total clears any temp HP left, so damage comes off current HP.
+        Enter(frm.tbxHPTemp, "5", frm.btnHPTempSet)
+        Enter(frm.tbxHPTotal, "45", frm.btnHPTotSet)
+        Enter(frm.tbxHPDmg, "3", frm.btnDamage)
+        Assert.AreEqual("42", frm.tbxHPCurr.Text)
     End Sub
 
     <Test>
@@ -132,12 +138,17 @@ Public Class frmMainTests
         Enter(frm.tbxSurgesTotal, "4", frm.btnSurgeSet)
         Enter(frm.tbxHPDmg, "10", frm.btnDamage)
         frm.btnSurge.PerformClick()
+        Enter(frm.tbxHPDmg, "15", frm.btnDamage)
         Enter(frm.tbxHPTemp, "5", frm.btnHPTempSet)
         frm.btnRest.PerformClick()
         Assert.AreEqual("30", frm.tbxHPCurr.Text)
         Assert.AreEqual("4", frm.tbxSurgesLeft.Text)
         Assert.AreEqual("0", frm.tbxHPTemp.Text)
         Assert.AreEqual("Rested", LastEntry())
+        Assert.IsFalse(frm.lblBloodied.Visible)
+        Enter(frm.tbxHPDmg, "45", frm.btnDamage)
+        frm.btnRest.PerformClick()
+        Assert.IsFalse(frm.lblDead.Visible)
 
         Enter(frm.tbxHPTemp, "5", frm.btnHPTempSet)
         frm.btnEncEnd.PerformClick()
@@ -145,6 +156,23 @@ Public Class frmMainTests
         Assert.AreEqual("Encounter Ended", LastEntry())
         Enter(frm.tbxHPDmg, "1", frm.btnDamage)
         Assert.AreEqual("29", frm.tbxHPCurr.Text)
+    End Sub
+
+    <Test>
+    Public Sub TextThatIsNotANumberOrAnEmptyHealChangesNothing()
+        Enter(frm.tbxHPTotal, "30", frm.btnHPTotSet)
+        Enter(frm.tbxSurgesTotal, "2", frm.btnSurgeSet)
+        Enter(frm.tbxHPDmg, "x", frm.btnDamage)
+        Enter(frm.tbxHPHeal, "x", frm.btnHeal)
+        Enter(frm.tbxHPHeal, "", frm.btnHeal)
+        frm.cbxHPFree.Checked = True
+        Enter(frm.tbxHPHeal, "", frm.btnHeal)
+        Assert.IsTrue(frm.cbxHPFree.Checked)
+        Enter(frm.tbxHPTemp, "x", frm.btnHPTempSet)
+        Enter(frm.tbxSurgesTotal, "x", frm.btnSurgeSet)
+        Enter(frm.tbxHPTotal, "x", frm.btnHPTotSet)
+        Assert.AreEqual("30", frm.tbxHPCurr.Text)
+        Assert.AreEqual("2", frm.tbxSurgesLeft.Text)
     End Sub
 
     <Test>
@@ -236,6 +264,31 @@ Public Class frmMainTests
         IO.File.Delete(sFile)
         Assert.AreEqual(New String() {"Aria", "20", "5", "0", "6", "5", "1", "a"}, New String() {frm.tbxName.Text, frm.tbxHPTotal.Text, _
             frm.tbxHPCurr.Text, frm.tbxHPTemp.Text, frm.tbxSurgesTotal.Text, frm.tbxHPSurgesVal.Text, frm.tbxSurgesLeft.Text, frm.tbxHPHistory.Text})
+    End Sub
+
+    <Test>
+    Public Sub ImportReportsOnlyAFileItCannotRead()
+        Dim sFile As String = IO.Path.GetTempFileName()
+        Dim shown As New List(Of String)
+        Dim closeBox As Action(Of Form) = Sub(dlg)
+                                             shown.Add(dlg.Text)
+                                             dlg.Close()
+                                         End Sub
+        ' As Export writes a character whose surges were never set.
+        IO.File.WriteAllText(sFile, "<Characters><Character Name=""Aria""><HP Total=""20"" Current=""20"" Temp=""0"" />" & _
+            "<HealingSurges Total="""" HealVal=""5"" Remaining="""" /><History /></Character></Characters>")
+        Dim tmr As Timer = AnswerDialogs(ChooseFile(sFile), closeBox)
+        frm.btnImport.PerformClick()
+        tmr.Stop()
+        Assert.IsEmpty(shown)
+        Assert.AreEqual("Aria", frm.tbxName.Text)
+
+        ' Import has let go of the file, so it can be written again.
+        IO.File.WriteAllText(sFile, "<Characters />")
+        AnswerDialogs(ChooseFile(sFile), closeBox)
+        frm.btnImport.PerformClick()
+        IO.File.Delete(sFile)
+        Assert.AreEqual(New String() {"XML Error"}, shown.ToArray)
     End Sub
 
 End Class

@@ -223,6 +223,7 @@ Public Class frmMain
         HistoryAdd(aCharDetails(iID, 7), False, True)
         HistoryAdd("---OLD HISTORY---", False, True)
         CharNameSet(aCharDetails(iID, 0), False, True)
+        ' Val reads an empty value, as Export writes for a box never set, as 0.
         HPTotalSet(Val(aCharDetails(iID, 1)), False, True)
         HPCurrSet(Val(aCharDetails(iID, 2)), False, True)
         HPTempSet(Val(aCharDetails(iID, 3)), False, True)

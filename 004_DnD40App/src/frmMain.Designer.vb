@@ -61,7 +61,7 @@ Partial Class frmMain
         Me.ttpTextBoxes = New System.Windows.Forms.ToolTip(Me.components)
         Me.btnImport = New System.Windows.Forms.Button
         Me.grpImpExp = New System.Windows.Forms.GroupBox
-        Me.brnExport = New System.Windows.Forms.Button
+        Me.btnExport = New System.Windows.Forms.Button
         Me.llbMulti = New System.Windows.Forms.LinkLabel
         Me.diaSaveFileDialog = New System.Windows.Forms.SaveFileDialog
         Me.diaOpenFileDialog = New System.Windows.Forms.OpenFileDialog
@@ -418,7 +418,7 @@ Partial Class frmMain
         '
         'grpImpExp
         '
-        Me.grpImpExp.Controls.Add(Me.brnExport)
+        Me.grpImpExp.Controls.Add(Me.btnExport)
         Me.grpImpExp.Controls.Add(Me.btnImport)
         Me.grpImpExp.Location = New System.Drawing.Point(17, 352)
         Me.grpImpExp.Name = "grpImpExp"
@@ -427,14 +427,14 @@ Partial Class frmMain
         Me.grpImpExp.TabStop = False
         Me.grpImpExp.Text = "Import/Export"
         '
-        'brnExport
+        'btnExport
         '
-        Me.brnExport.Location = New System.Drawing.Point(112, 19)
-        Me.brnExport.Name = "brnExport"
-        Me.brnExport.Size = New System.Drawing.Size(75, 23)
-        Me.brnExport.TabIndex = 16
-        Me.brnExport.Text = "Export"
-        Me.brnExport.UseVisualStyleBackColor = True
+        Me.btnExport.Location = New System.Drawing.Point(112, 19)
+        Me.btnExport.Name = "btnExport"
+        Me.btnExport.Size = New System.Drawing.Size(75, 23)
+        Me.btnExport.TabIndex = 16
+        Me.btnExport.Text = "Export"
+        Me.btnExport.UseVisualStyleBackColor = True
         '
         'llbMulti
         '
@@ -531,7 +531,7 @@ Partial Class frmMain
     Friend WithEvents ttpTextBoxes As System.Windows.Forms.ToolTip
     Friend WithEvents btnImport As System.Windows.Forms.Button
     Friend WithEvents grpImpExp As System.Windows.Forms.GroupBox
-    Friend WithEvents brnExport As System.Windows.Forms.Button
+    Friend WithEvents btnExport As System.Windows.Forms.Button
     Friend WithEvents llbMulti As System.Windows.Forms.LinkLabel
     Friend WithEvents diaSaveFileDialog As System.Windows.Forms.SaveFileDialog
     Friend WithEvents diaOpenFileDialog As System.Windows.Forms.OpenFileDialog

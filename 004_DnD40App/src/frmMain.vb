@@ -17,7 +17,7 @@ Public Class frmMain
     '----------------------------------------------------------------------------------------------
     Private Sub btnDamage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDamage.Click
 
-        Dim iDamage As Decimal                              ' Temp variable for calculations
+        Dim dDamage As Decimal                              ' Temp variable for calculations
 
         If tbxHPTotal.Text = "" Then                        ' If hp total textbox is nothing
             ' Do nothing
@@ -25,20 +25,20 @@ Public Class frmMain
         ElseIf IsNumeric(tbxHPDmg.Text) Then                ' If damage textbox holds a number
 
             ' The damage text is converted to Decimal implicitly, so it has to hold a number.
-            iDamage = tbxHPDmg.Text                         ' Move damage text to temp var
+            dDamage = tbxHPDmg.Text                         ' Move damage text to temp var
 
             If dTempHP > 0 Then                             ' If Temp HP > 0
-                If dTempHP > iDamage Then                   ' take from temp HP first
-                    dTempHP = dTempHP - iDamage
+                If dTempHP > dDamage Then                   ' take from temp HP first
+                    dTempHP = dTempHP - dDamage
                     tbxHPHistory.Text = "D: Lost " + _
-                        iDamage.ToString + " Temp HP" + vbNewLine + tbxHPHistory.Text
+                        dDamage.ToString + " Temp HP" + vbNewLine + tbxHPHistory.Text
                     tbxHPTemp.Text = dTempHP.ToString
-                    iDamage = 0                             ' temp HP took it all
+                    dDamage = 0                             ' temp HP took it all
                 Else                                        ' If damage is more than temp hp
                     ' Example: 5 temp HP and 8 damage leaves 3 to come off current HP, and temp
                     ' drops to 0. Damage equal to the temp HP also lands here and leaves no damage
                     ' for current HP.
-                    iDamage = iDamage - dTempHP
+                    dDamage = dDamage - dTempHP
                     tbxHPHistory.Text = "D: Lost " + _
                         dTempHP.ToString + " Temp HP" + vbNewLine + tbxHPHistory.Text
                     dTempHP = 0
@@ -48,7 +48,7 @@ Public Class frmMain
 
             ' Previous HP is captured after the temp HP is used up but before current HP changes.
             dPrevHP = dCurrHP                               ' Move last recorded HP to previous field
-            dCurrHP = dCurrHP - iDamage                     ' Take damage from current hp
+            dCurrHP = dCurrHP - dDamage                     ' Take damage from current hp
             tbxHPCurr.Text = dCurrHP.ToString               ' Update current hp textbox
             tbxHPHistory.Text = "D: " + dCurrHP.ToString + vbNewLine + tbxHPHistory.Text
             ' The label checks mean "Bloodied!" is logged only once per crossing, not on every
@@ -319,7 +319,7 @@ Public Class frmMain
 
     'Export Button
     '-------------------------------------------------------------------------
-    Private Sub brnExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles brnExport.Click
+    Private Sub btnExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExport.Click
         ' Export only runs when the user confirms a file name.
         If diaSaveFileDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
             SingleXML.Export(diaSaveFileDialog.FileName)

@@ -180,7 +180,7 @@ Public Class frmMainTests
         frm.btnSurge.PerformClick()
         Enter(frm.tbxHPTemp, "2", frm.btnHPTempSet)
         AnswerDialogs(ChooseFile(sFile))
-        frm.brnExport.PerformClick()
+        frm.btnExport.PerformClick()
         Dim sHistory As String() = frm.tbxHPHistory.Lines
 
         DropMainForm()

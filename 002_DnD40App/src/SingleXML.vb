@@ -44,7 +44,6 @@ Public Class SingleXML
         ' External DTDs or entities named in the file are not fetched.
         reader.XmlResolver = Nothing
         Dim i As Integer = 0, j As Integer = 0
-        Dim arrays(20, 7) As String
         'i = row
         'j = col
         Try
@@ -83,7 +82,7 @@ Public Class SingleXML
             End While
             CopyArray()
         Catch ex As Exception
-            MsgBox("XML Import Failed:" & vbNewLine & ex.Message.ToString, MsgBoxStyle.Information, "XML Error")
+            MsgBox("XML Import Failed:" & vbNewLine & ex.Message, MsgBoxStyle.Information, "XML Error")
         End Try
         ' Also reached after a failure, since the Catch does not rethrow.
         reader.Close()

@@ -116,7 +116,7 @@ Public Class SingleXML
             frmMain.CharacterSet(listArray(0))
 
         Catch ex As Exception
-            MsgBox("XML Import Failed:" & vbNewLine & ex.Message.ToString, MsgBoxStyle.Information, "XML Error")
+            MsgBox("XML Import Failed:" & vbNewLine & ex.Message, MsgBoxStyle.Information, "XML Error")
         End Try
         ' Close releases the file, after a failure too.
         XMLReader.Close()

@@ -24,6 +24,19 @@ Public Class frmMainTests
         Return Array.FindAll(frm.tbxHPHistory.Lines, Function(l) l = entry).Length
     End Function
 
+    ''' <summary>
+    ''' Exports to sFile, opens a new main form and imports the file's character there.
+    ''' </summary>
+    Private Sub ExportAndImportInANewForm(ByVal sFile As String)
+        AnswerDialogs(ChooseFile(sFile))
+        frm.ExportToolStripMenuItem.PerformClick()
+        DropMainForm()
+        ShowMainForm()
+        AnswerDialogs(ChooseFile(sFile), Sub(dlg) CType(dlg, DnD_4._0_App.frmCharSelect).OK_Button.PerformClick())
+        frm.ImportToolStripMenuItem.PerformClick()
+        IO.File.Delete(sFile)
+    End Sub
+
     <Test>
     Public Sub SetTotalHPDerivesSurgeValueAndFillsCurrentHP()
         Enter(frm.tbxHPTotal, "31", frm.btnHPTotSet)
@@ -152,14 +165,7 @@ Public Class frmMainTests
         Enter(frm.tbxSurgesTotal, "4", frm.btnSurgeSet)
         frm.btnSurge.PerformClick()
         Enter(frm.tbxHPTemp, "2", frm.btnHPTempSet)
-        AnswerDialogs(ChooseFile(sFile))
-        frm.ExportToolStripMenuItem.PerformClick()
-
-        DropMainForm()
-        ShowMainForm()
-        AnswerDialogs(ChooseFile(sFile), Sub(dlg) CType(dlg, DnD_4._0_App.frmCharSelect).OK_Button.PerformClick())
-        frm.ImportToolStripMenuItem.PerformClick()
-        IO.File.Delete(sFile)
+        ExportAndImportInANewForm(sFile)
         Assert.AreEqual(New String() {"Aria", "31", "28", "2", "4", "7", "3"}, New String() {frm.tbxName.Text, frm.tbxHPTotal.Text, _
             frm.tbxHPCurr.Text, frm.tbxHPTemp.Text, frm.tbxSurgesTotal.Text, frm.tbxHPSurgesVal.Text, frm.tbxSurgesLeft.Text})
         Dim lines As String() = frm.tbxHPHistory.Lines
@@ -175,14 +181,7 @@ Public Class frmMainTests
         Dim sFile As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString & ".xml")
         frm.tbxName.Text = "Aria"
         Enter(frm.tbxHPTotal, "30", frm.btnHPTotSet)
-        AnswerDialogs(ChooseFile(sFile))
-        frm.ExportToolStripMenuItem.PerformClick()
-
-        DropMainForm()
-        ShowMainForm()
-        AnswerDialogs(ChooseFile(sFile), Sub(dlg) CType(dlg, DnD_4._0_App.frmCharSelect).OK_Button.PerformClick())
-        frm.ImportToolStripMenuItem.PerformClick()
-        IO.File.Delete(sFile)
+        ExportAndImportInANewForm(sFile)
         Assert.AreEqual(New String() {"30", "0", "0"}, New String() {frm.tbxHPCurr.Text, frm.tbxSurgesTotal.Text, frm.tbxSurgesLeft.Text})
     End Sub
 

@@ -92,30 +92,28 @@ Public Class frmMain
             cbxHPFree.Checked = False
         End If
 
-        If tbxHPHeal.Text <> "" Then
-            ' Healing from below zero starts at 0 (Nothing is 0 for Decimal). So -7 healed by 10
-            ' gives 10, not 3.
-            If dCurrHP < 0 Then
-                dCurrHP = Nothing
-            End If
-            dPrevHP = dCurrHP
-            dCurrHP += CDbl(tbxHPHeal.Text)
-            ' Healing never raises current HP above the total.
-            If dCurrHP > dTotalHP Then
-                dCurrHP = dTotalHP
-            End If
-            tbxHPCurr.Text = dCurrHP.ToString
-            HistoryAdd("You heal " & tbxHPHeal.Text & " HP", False, False)
-
-            ' Re-evaluated both ways, so healing above the threshold clears the label.
-            If dCurrHP <= dBloodiedHP Then
-                lblBloodied.Visible = True
-            Else
-                lblBloodied.Visible = False
-            End If
-
-            tbxHPHeal.Text = String.Empty
+        ' Healing from below zero starts at 0 (Nothing is 0 for Decimal). So -7 healed by 10
+        ' gives 10, not 3.
+        If dCurrHP < 0 Then
+            dCurrHP = Nothing
         End If
+        dPrevHP = dCurrHP
+        dCurrHP += CDbl(tbxHPHeal.Text)
+        ' Healing never raises current HP above the total.
+        If dCurrHP > dTotalHP Then
+            dCurrHP = dTotalHP
+        End If
+        tbxHPCurr.Text = dCurrHP.ToString
+        HistoryAdd("You heal " & tbxHPHeal.Text & " HP", False, False)
+
+        ' Re-evaluated both ways, so healing above the threshold clears the label.
+        If dCurrHP <= dBloodiedHP Then
+            lblBloodied.Visible = True
+        Else
+            lblBloodied.Visible = False
+        End If
+
+        tbxHPHeal.Text = String.Empty
     End Sub
 
     Private Sub btnSurge_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSurge.Click

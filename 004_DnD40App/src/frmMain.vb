@@ -95,25 +95,23 @@ Public Class frmMain
                 cbxHPFree.Checked = False
             End If
 
-            If tbxHPHeal.Text <> "" Then                        ' If Heal textbox has a value in it
-                ' Negative HP is raised to 0 before healing, so the heal counts from zero. For
-                ' example, -7 healed by 10 gives 10, not 3.
-                If dCurrHP < 0 Then dCurrHP = 0                 ' bring current value to zero
-                dPrevHP = dCurrHP                               ' transfer last hp into previous hp
-                dCurrHP = dCurrHP + tbxHPHeal.Text              ' take the heal value and add it to the current hp
-                If dCurrHP > dTotalHP Then                      ' If currHP > totalHP, set currhp = totalhp
-                    dCurrHP = dTotalHP
-                End If
-                tbxHPCurr.Text = dCurrHP.ToString               ' Update current HP textbox
-                tbxHPHistory.Text = "H: " + dCurrHP.ToString + vbNewLine + tbxHPHistory.Text
-                ' The label is set both ways, so healing above the bloodied value clears it.
-                If dCurrHP <= dBloodiedHP Then                  ' If currhp <= bled
-                    lblBloodied.Visible = True                  ' Show bloodied label
-                Else                                            ' if currhp > bled (pushing the case)
-                    lblBloodied.Visible = False                 ' Hide bloodied label
-                End If
-                tbxHPHeal.Text = String.Empty                   ' Clear out text in heal textbox
+            ' Negative HP is raised to 0 before healing, so the heal counts from zero. For
+            ' example, -7 healed by 10 gives 10, not 3.
+            If dCurrHP < 0 Then dCurrHP = 0                 ' bring current value to zero
+            dPrevHP = dCurrHP                               ' transfer last hp into previous hp
+            dCurrHP = dCurrHP + tbxHPHeal.Text              ' take the heal value and add it to the current hp
+            If dCurrHP > dTotalHP Then                      ' If currHP > totalHP, set currhp = totalhp
+                dCurrHP = dTotalHP
             End If
+            tbxHPCurr.Text = dCurrHP.ToString               ' Update current HP textbox
+            tbxHPHistory.Text = "H: " + dCurrHP.ToString + vbNewLine + tbxHPHistory.Text
+            ' The label is set both ways, so healing above the bloodied value clears it.
+            If dCurrHP <= dBloodiedHP Then                  ' If currhp <= bled
+                lblBloodied.Visible = True                  ' Show bloodied label
+            Else                                            ' if currhp > bled (pushing the case)
+                lblBloodied.Visible = False                 ' Hide bloodied label
+            End If
+            tbxHPHeal.Text = String.Empty                   ' Clear out text in heal textbox
 
         End If
 
